@@ -13,7 +13,7 @@ Partial Class Form_Main
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form_Main))
-        Me.SerialPort_Modbus = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort_Modbus = New SerialPort_Mono(Me.components)
         Me.GroupBox_SerialPort = New System.Windows.Forms.GroupBox()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.ComboBox_Adapter = New System.Windows.Forms.ComboBox()

@@ -21,7 +21,7 @@ Partial Class Form_Main
     'Является обязательной для конструктора форм Windows Forms
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents SerialPort_Modbus As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort_Modbus As SerialPort_Mono
     Friend WithEvents GroupBox_SerialPort As System.Windows.Forms.GroupBox
     Friend WithEvents Label_StopBits As System.Windows.Forms.Label
     Friend WithEvents ComboBox_StopBits As System.Windows.Forms.ComboBox

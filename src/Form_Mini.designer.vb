@@ -83,7 +83,7 @@ Partial Class Form_Mini
         Me.ToolStripMenuItem_About = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripMenuItem_Exit = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SerialPort_Modbus = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort_Modbus = New SerialPort_Mono(Me.components)
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel_Info = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel_RTS = New System.Windows.Forms.ToolStripStatusLabel()
@@ -766,7 +766,7 @@ Partial Class Form_Mini
     Friend WithEvents ToolStripMenuItem_Reset As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem_Exit As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SerialPort_Modbus As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort_Modbus As SerialPort_Mono
     Friend WithEvents TextBox_Value As System.Windows.Forms.TextBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel_Info As System.Windows.Forms.ToolStripStatusLabel
