@@ -218,7 +218,7 @@ Partial Public Class Form_Main
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
 
             i_value = RX_data(i)
-            If i_value >= 1 And i_value <= Unit_A.Length Then
+            If i_value >= 1 And i_value <= BaudRate_A.Length Then
                 s = BaudRate_A(i_value - 1) & " (" & i_value & ")"
             Else
                 s = "ERROR" & " (" & i_value & ")"

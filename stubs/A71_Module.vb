@@ -75,7 +75,7 @@ Module A71_Module
             reply.AddRange(r.Skip(2 * first).Take(2 * count))
             Return Finish(reply)
         End If
-        If frame.Length <> 9 + 2 * count + 2 OrElse frame(6) <> 2 * count Then Return Finish(Exception_Reply(reply, 3))
+        If frame.Length <> 9 + 2 * count OrElse frame(6) <> 2 * count Then Return Finish(Exception_Reply(reply, 3))
         For reg As Integer = Math.Max(first, 5) To first + count - 1
             r(2 * reg) = frame(7 + 2 * (reg - first))
             r(2 * reg + 1) = frame(8 + 2 * (reg - first))
