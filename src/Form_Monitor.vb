@@ -81,7 +81,9 @@ Public Class Form_Monitor
     Private Sub Timer_Scan_Tick(sender As Object, e As EventArgs) Handles Timer_Scan.Tick
         Dim my_Temp_String As String
         If DataGridView_A71.RowCount <> 0 Then
-            Scanning_Status()
+            ' A send that found the port closed has cleared Scanning_Run; the monitor then stops.
+            ' While it runs, the poll goes on from the row it has reached.
+            If Not Scanning_Run Then Scanning_Status()
             ' TimeOut_Wait adds up timer milliseconds until it reaches the port ReadTimeout. With
             ' Interval 100 and ReadTimeout 1000, that is 10 ticks.
             TimeOut_Wait += Timer_Scan.Interval

@@ -6,6 +6,9 @@ Imports A71.My
 ''' </summary>
 Public Class JobTests
     Private Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("A71_PORT"), "/dev/ttyUSB0")
+    ' The settings' name as the program's code sees it: under the test host, Application.ProductName
+    ' called from here would name the tests.
+    Private Shared ReadOnly Product As String = GetType(Form_Main).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyProductAttribute), False)(0).Product
 
     ''' <summary>
     ''' Starts the detailed view as Sub Main does, on the line's port.
@@ -89,6 +92,77 @@ Public Class JobTests
                    form.ComboBox_BaudRate_W.SelectedIndex = 3
                    Write(form, 2)
                    form.Hide()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Concise_view_reads_and_writes_a_module()
+        Ui.Run(Sub()
+                   Dim main As Form_Main = Main_On_Line()
+                   main.ToolStripMenuItem_View_Standard.PerformClick()
+                   Dim mini As Form_Mini = MyProject.Forms.Form_Mini
+                   Assert.True(mini.Visible And Not main.Visible)
+                   mini.ComboBox_COM.SelectedItem = Port
+                   mini.ComboBox_SlaveID_RW.Text = 1
+                   mini.Button_Read.PerformClick()
+                   Wait_For(Function() mini.TextBox_Name.Text <> "")
+                   Assert.Equal({"0A71", "1", "3"}, {mini.TextBox_Name.Text, mini.TextBox_SN.Text, mini.TextBox_Revision.Text})
+                   Assert.Equal(CSng(mini.TextBox_Sensor_Ka.Text) * 10.5F + CSng(mini.TextBox_Sensor_Kb.Text), CSng(mini.TextBox_Value.Text), 3)
+                   Assert.Equal("ppm", mini.ComboBox_Unit.Text)
+                   Assert.Equal(1, CInt(mini.ComboBox_Modbus.Text))
+                   Assert.True(mini.CheckBox_View_WorkDot.Checked)
+
+                   Dim new_limit As Single = If(CSng(mini.TextBox_Limit.Text) = 12.5F, 25, 12.5F)
+                   mini.TextBox_Limit.Text = new_limit
+                   mini.Button_Write.PerformClick()
+                   Wait_For(Function() Scanning_Data)
+                   mini.Button_Read.PerformClick()
+                   Wait_For(Function() mini.TextBox_Name.Text <> "")
+                   Assert.Equal(new_limit, CSng(mini.TextBox_Limit.Text))
+
+                   mini.ToolStripMenuItem_View_Programmer.PerformClick()
+                   Assert.True(main.Visible And Not mini.Visible)
+                   main.Hide()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Monitor_polls_a_present_and_an_absent_module()
+        Ui.Run(Sub()
+                   Dim main As Form_Main = Main_On_Line()
+                   Dim failure As Exception = Nothing
+                   Answer_Dialog(Sub(monitor)
+                                     Dim m As Form_Monitor = monitor
+                                     Try
+                                         m.DataGridView_A71.Rows.Clear()
+                                         m.DataGridView_A71.Rows.Add("1")
+                                         m.DataGridView_A71.Rows.Add("3")
+                                         Answer_Dialog(Sub(box) Find(Of Button)(box, "Yes").PerformClick())
+                                         m.ToolStripMenuItem_Start.PerformClick()
+                                         ' A row's value shows until the poll comes round to it again.
+                                         Dim value As String = Nothing
+                                         Dim timed_out As Boolean = False
+                                         Wait_For(Function()
+                                                      If IsNumeric(m.DataGridView_A71.Rows(0).Cells("Values").Value) Then value = m.DataGridView_A71.Rows(0).Cells("Values").Value
+                                                      timed_out = timed_out OrElse CStr(m.DataGridView_A71.Rows(1).Cells("Values").Value) = "? (Time out)"
+                                                      Return value IsNot Nothing And timed_out
+                                                  End Function, 15)
+                                         Assert.Equal(10.5F, CSng(value))
+                                         Assert.NotNull(m.DataGridView_A71.Rows(0).Cells("DateAndTime").Value)
+                                         Assert.Equal(value, GetSetting(Product, "OPC\1", "Value"))
+                                         Assert.NotEqual("", GetSetting(Product, "OPC\1", "DateAndTime"))
+                                         Answer_Dialog(Sub(box) Find(Of Button)(box, "Yes").PerformClick())
+                                         m.ToolStripMenuItem_Start.PerformClick()
+                                         Assert.False(m.Timer_Scan.Enabled)
+                                     Catch ex As Exception
+                                         failure = ex
+                                         m.Timer_Scan.Enabled = False
+                                     End Try
+                                     m.Close()
+                                 End Sub)
+                   main.ToolStripMenuItem_Monitor.PerformClick()
+                   main.Hide()
+                   If failure IsNot Nothing Then Throw failure
                End Sub)
     End Sub
 End Class
