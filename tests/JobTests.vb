@@ -165,4 +165,68 @@ Public Class JobTests
                    If failure IsNot Nothing Then Throw failure
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Break_goes_out_on_the_open_port()
+        Ui.Run(Sub()
+                   Dim form As Form_Main = Main_On_Line()
+                   form.ToolStripMenuItem_Break.PerformClick()
+                   Assert.Equal("Selected COM port", form.ToolStripStatusLabel_Info.Text)
+                   Assert.False(form.SerialPort_Modbus.BreakState)
+                   Read(form, 1)
+                   form.Hide()
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Names the file in an open or save dialog and presses its button, as a user would.
+    ''' </summary>
+    Private Shared Sub Answer_File(path As String, button As String)
+        Answer_Dialog(Sub(dialog)
+                          Find(Of ComboBox)(dialog, "").Text = path
+                          Find(Of Button)(dialog, button).PerformClick()
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Config_is_saved_loaded_and_reset_through_the_menu()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "a71_" & Guid.NewGuid().ToString("N") & ".cfg")
+        Ui.Run(Sub()
+                   Settings_Load()
+                   Dim form As Form_Main = MyProject.Forms.Form_Main
+                   form.Show()
+                   form.TextBox_Limit.Text = 33
+                   Answer_File(path, "Save")
+                   form.ToolStripMenuItem_SaveConfig.PerformClick()
+                   Assert.Contains("Limit=33", IO.File.ReadAllLines(path))
+
+                   form.TextBox_Limit.Text = 44
+                   Answer_File(path, "Open")
+                   form.ToolStripMenuItem_LoadConfig.PerformClick()
+                   Assert.Equal(33.0F, Limit)
+                   Assert.Equal("33", form.TextBox_Limit.Text)
+
+                   Answer_Dialog(Sub(box) Find(Of Button)(box, "Yes").PerformClick())
+                   form.ToolStripMenuItem_Reset.PerformClick()
+                   Assert.Equal(1.0F, Limit)
+                   Assert.Equal("1", form.TextBox_Limit.Text)
+                   form.Hide()
+               End Sub)
+        IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub A_send_with_no_port_open_is_logged_and_refused()
+        Ui.Run(Sub()
+                   Settings_Load()
+                   Dim form As Form_Main = MyProject.Forms.Form_Main
+                   form.Show()
+                   Assert.False(form.SerialPort_Modbus.IsOpen)
+                   Request_R_Prepare()
+                   form.TX_Data_Send()
+                   Assert.Equal("COM port is closed, please select a COM port", form.ToolStripStatusLabel_Info.Text)
+                   Assert.EndsWith(" - TX: 01 03 00 00 00 0E C4 0E ", form.RichTextBox_Terminal.Lines(form.RichTextBox_Terminal.Lines.Length - 2))
+                   form.Hide()
+               End Sub)
+    End Sub
 End Class
