@@ -66,16 +66,17 @@ Public Class JobTests
     Public Sub Detailed_view_writes_a_module()
         Ui.Run(Sub()
                    Dim form As Form_Main = Main_On_Line()
-                   Dim ka As Single = If(Ka = 2, 3, 2)
-                   form.TextBox_Sensor_Ka.Text = ka
+                   Read(form, 2)
+                   Dim new_ka As Single = If(CSng(Value(form, "Ka")) = 2, 3, 2)
+                   form.TextBox_Sensor_Ka.Text = new_ka
                    form.TextBox_Sensor_Kb.Text = 1
                    form.TextBox_Limit.Text = 7.5
                    form.CheckBox_Relay.Checked = False
                    Write(form, 2)
                    Read(form, 2)
-                   Assert.Equal(ka, CSng(Value(form, "Ka")))
+                   Assert.Equal(new_ka, CSng(Value(form, "Ka")))
                    Assert.Equal(7.5F, CSng(Value(form, "Limit")))
-                   Assert.Equal(ka * 20.5F + 1, CSng(Value(form, "Value")))
+                   Assert.Equal(new_ka * 20.5F + 1, CSng(Value(form, "Value")))
                    Assert.Contains("Relay = Off", Value(form, "View"))
                    form.Hide()
                End Sub)
