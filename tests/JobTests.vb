@@ -11,12 +11,10 @@ Public Class JobTests
     Private Shared ReadOnly Product As String = GetType(Form_Main).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyProductAttribute), False)(0).Product
 
     ''' <summary>
-    ''' Starts the detailed view as Sub Main does, on the line's port.
+    ''' Starts the detailed view on the line's port.
     ''' </summary>
     Private Shared Function Main_On_Line() As Form_Main
-        Settings_Load()
-        Dim form As Form_Main = MyProject.Forms.Form_Main
-        form.Show()
+        Dim form As Form_Main = Start_Detailed_View()
         form.ComboBox_COM.SelectedItem = Port
         Assert.True(form.SerialPort_Modbus.IsOpen, form.ToolStripStatusLabel_Info.Text)
         Return form
@@ -193,9 +191,7 @@ Public Class JobTests
     Public Sub Config_is_saved_loaded_and_reset_through_the_menu()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "a71_" & Guid.NewGuid().ToString("N") & ".cfg")
         Ui.Run(Sub()
-                   Settings_Load()
-                   Dim form As Form_Main = MyProject.Forms.Form_Main
-                   form.Show()
+                   Dim form As Form_Main = Start_Detailed_View()
                    form.TextBox_Limit.Text = 33
                    Answer_File(path, "Save")
                    form.ToolStripMenuItem_SaveConfig.PerformClick()
@@ -219,9 +215,7 @@ Public Class JobTests
     <Fact>
     Public Sub A_send_with_no_port_open_is_logged_and_refused()
         Ui.Run(Sub()
-                   Settings_Load()
-                   Dim form As Form_Main = MyProject.Forms.Form_Main
-                   form.Show()
+                   Dim form As Form_Main = Start_Detailed_View()
                    Assert.False(form.SerialPort_Modbus.IsOpen)
                    Request_R_Prepare()
                    form.TX_Data_Send()

@@ -1,5 +1,3 @@
-Imports A71.My
-
 ''' <summary>
 ''' The rules the jobs rest on: the requests byte for byte, the check of a reply, and the settings.
 ''' </summary>
@@ -52,9 +50,7 @@ Public Class RuleTests
     <Fact>
     Public Sub A_setting_a_form_saves_is_the_one_loaded_at_the_next_start()
         Ui.Run(Sub()
-                   Settings_Load()
-                   Dim form As Form_Main = MyProject.Forms.Form_Main
-                   form.Show()
+                   Dim form As Form_Main = Start_Detailed_View()
                    Dim picked As Integer = (form.ComboBox_Unit.SelectedIndex + 1) Mod Unit_A.Length
                    form.ComboBox_Unit.SelectedIndex = picked
                    form.Hide()

@@ -63,6 +63,16 @@ Module Ui
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' Loads the settings and shows the detailed view, as Sub Main does.
+    ''' </summary>
+    Public Function Start_Detailed_View() As Form_Main
+        Settings_Load()
+        Dim form As Form_Main = Global.A71.My.MyProject.Forms.Form_Main
+        form.Show()
+        Return form
+    End Function
+
     Public Function Find(Of T As Control)(parent As Control, Optional text As String = Nothing) As T
         For Each c As Control In parent.Controls
             If TypeOf c Is T AndAlso (text Is Nothing OrElse c.Text.Replace("&", "") = text) Then Return c
