@@ -306,6 +306,8 @@ Partial Public Class Form_Main
         End If
 ' The two bytes after the data are shown together as one hex pair. These are the checksum bytes.
 Data_End:
+        ' A float cut short moved i two bytes past the data, so the place is taken from the byte count.
+        i = 3 + RX_data(2)
         DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
         DataGridView_Read.Rows(Register_counter).Cells("Values").Value = HexS(RX_data(i)) & HexS(RX_data(i + 1))
     End Sub

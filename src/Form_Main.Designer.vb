@@ -3,6 +3,8 @@ Partial Class Form_Main
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
+        ' The designer's values are not the stored settings: handlers stay quiet until Config clears this.
+        Status_Edit = True
         InitializeComponent()
     End Sub
 

@@ -127,6 +127,9 @@ Public Class Form_Mini
     Private Sub Button_Read_Click(sender As Object, e As EventArgs) Handles Button_Read.Click
         Scanning_Run = False
         Clear_Fields()
+        ' Display decodes a full reply, whatever range the detailed view asks for.
+        Register_First = Register_Min
+        Registers_N = Register_N
         Request_R_Prepare()
         If TX_Data_Send() Then
             ToolStripStatusLabel_Info.Text = "Data read"

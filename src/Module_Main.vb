@@ -292,6 +292,13 @@ Public Module Module_Main
     End Sub
 
     Public Sub Menu_Monitor(owner As Form)
+        ' The monitor polls through the detailed view, so the concise view hands it its port.
+        If owner Is Form_Mini Then
+            Dim port As Object = Form_Mini.ComboBox_COM.SelectedItem
+            Menu_View_Detailed()
+            Form_Main.ComboBox_COM.SelectedItem = port
+            owner = Form_Main
+        End If
         Form_Monitor.ShowDialog(owner)
     End Sub
 

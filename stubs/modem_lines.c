@@ -1,11 +1,14 @@
 /* Stand-in for a serial adapter's modem lines on a pseudo-terminal. Preloaded with LD_PRELOAD:
  * where the real ioctl answers TIOCMGET, TIOCMSET, TIOCMBIS or TIOCMBIC with ENOTTY or EINVAL,
- * as a pseudo-terminal does, the call works on a word of lines kept here instead. */
+ * as a pseudo-terminal does, the call works on a word of lines kept here instead. A pseudo-terminal
+ * carries bytes, not parity bits, and its tcsetattr answers EINVAL for some parity settings (Even):
+ * where it does, the same settings are applied again with the parity bits cleared. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <errno.h>
 #include <stdarg.h>
 #include <sys/ioctl.h>
+#include <termios.h>
 
 static int lines = TIOCM_DSR | TIOCM_CTS | TIOCM_CAR;
 
@@ -29,4 +32,17 @@ int ioctl(int fd, unsigned long request, ...)
     case TIOCMBIC: lines &= ~*word; return 0;
     }
     return rc;
+}
+
+int tcsetattr(int fd, int actions, const struct termios *t)
+{
+    static int (*real_tcsetattr)(int, int, const struct termios *);
+    if (!real_tcsetattr)
+        real_tcsetattr = (int (*)(int, int, const struct termios *))dlsym(RTLD_NEXT, "tcsetattr");
+    int rc = real_tcsetattr(fd, actions, t);
+    if (rc == 0 || errno != EINVAL)
+        return rc;
+    struct termios bytes = *t;
+    bytes.c_cflag &= ~(PARENB | PARODD | CMSPAR);
+    return real_tcsetattr(fd, actions, &bytes);
 }

@@ -27,10 +27,10 @@ Public Class JobTests
         Return Nothing
     End Function
 
-    Private Shared Sub Read(form As Form_Main, id As Integer)
+    Private Shared Sub Read(form As Form_Main, id As Integer, Optional first As Integer = 40001, Optional n As Integer = 14)
         form.ComboBox_SlaveID_R.Text = id
-        form.NumericUpDown_Register_First.Value = 40001
-        form.NumericUpDown_Registers_N.Value = 14
+        form.NumericUpDown_Register_First.Value = first
+        form.NumericUpDown_Registers_N.Value = n
         form.Button_Send_R.PerformClick()
         Wait_For(Function() Value(form, "CRC") <> "")
     End Sub
@@ -44,9 +44,10 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Detailed_view_reads_a_module()
+    Public Sub Detailed_view_reads_a_module_in_full_and_in_part()
         Ui.Run(Sub()
                    Dim form As Form_Main = Main_On_Line()
+                   form.ComboBox_Parity.SelectedItem = "Even"
                    Read(form, 1)
                    Assert.Equal("0A71", Value(form, "Name"))
                    Assert.Equal(CSng(Value(form, "Ka")) * 10.5 + CSng(Value(form, "Kb")), CSng(Value(form, "Value")), 3)
@@ -56,6 +57,11 @@ Public Class JobTests
                    Assert.Matches("^[0-9A-F]{4}$", Value(form, "CRC"))
                    Assert.Contains(" - TX: 01 03 00 00 00 0E C4 0E", form.RichTextBox_Terminal.Text)
                    Assert.Contains(" - RX: 01 03 1C 0A 71 ", form.RichTextBox_Terminal.Text)
+
+                   ' 40006 to 40010 ends in the first half of Limit; the CRC row shows the frame's last two bytes.
+                   Read(form, 1, 40006, 5)
+                   Dim rx() As String = form.RichTextBox_Terminal.Lines.Last(Function(l) l.Contains(" - RX: ")).Trim().Split(" "c)
+                   Assert.Equal(rx(rx.Length - 2) & rx(rx.Length - 1), Value(form, "CRC"))
                    form.Hide()
                End Sub)
     End Sub
@@ -94,14 +100,21 @@ Public Class JobTests
                End Sub)
     End Sub
 
+    Private Shared Function Concise_On_Line(main As Form_Main) As Form_Mini
+        main.ToolStripMenuItem_View_Standard.PerformClick()
+        Dim mini As Form_Mini = MyProject.Forms.Form_Mini
+        Assert.True(mini.Visible And Not main.Visible)
+        mini.ComboBox_COM.SelectedItem = Port
+        Return mini
+    End Function
+
     <Fact>
     Public Sub Concise_view_reads_and_writes_a_module()
         Ui.Run(Sub()
                    Dim main As Form_Main = Main_On_Line()
-                   main.ToolStripMenuItem_View_Standard.PerformClick()
-                   Dim mini As Form_Mini = MyProject.Forms.Form_Mini
-                   Assert.True(mini.Visible And Not main.Visible)
-                   mini.ComboBox_COM.SelectedItem = Port
+                   main.NumericUpDown_Register_First.Value = 40006
+                   main.NumericUpDown_Registers_N.Value = 5
+                   Dim mini As Form_Mini = Concise_On_Line(main)
                    mini.ComboBox_SlaveID_RW.Text = 1
                    mini.Button_Read.PerformClick()
                    Wait_For(Function() mini.TextBox_Name.Text <> "")
@@ -126,9 +139,10 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Monitor_polls_a_present_and_an_absent_module()
+    Public Sub Monitor_from_the_concise_view_polls_a_present_and_an_absent_module()
         Ui.Run(Sub()
                    Dim main As Form_Main = Main_On_Line()
+                   Dim mini As Form_Mini = Concise_On_Line(main)
                    Dim failure As Exception = Nothing
                    Answer_Dialog(Sub(monitor)
                                      Dim m As Form_Monitor = monitor
@@ -159,7 +173,8 @@ Public Class JobTests
                                      End Try
                                      m.Close()
                                  End Sub)
-                   main.ToolStripMenuItem_Monitor.PerformClick()
+                   mini.ToolStripMenuItem_Monitor.PerformClick()
+                   Assert.True(main.Visible And Not mini.Visible)
                    main.Hide()
                    If failure IsNot Nothing Then Throw failure
                End Sub)
@@ -217,6 +232,9 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim form As Form_Main = Start_Detailed_View()
                    Assert.False(form.SerialPort_Modbus.IsOpen)
+                   form.NumericUpDown_Register_First.Value = 40001
+                   form.NumericUpDown_Registers_N.Value = 14
+                   form.ComboBox_SlaveID_R.Text = 1
                    Request_R_Prepare()
                    form.TX_Data_Send()
                    Assert.Equal("COM port is closed, please select a COM port", form.ToolStripStatusLabel_Info.Text)

@@ -53,10 +53,19 @@ Public Class RuleTests
                    Dim form As Form_Main = Start_Detailed_View()
                    Dim picked As Integer = (form.ComboBox_Unit.SelectedIndex + 1) Mod Unit_A.Length
                    form.ComboBox_Unit.SelectedIndex = picked
+                   Dim new_limit As Single = If(Limit = 30, 40, 30)
+                   form.TextBox_Limit.Text = new_limit
                    form.Hide()
+                   ' The next start builds a new detailed view.
+                   Global.A71.My.MyProject.Forms.Form_Main = Nothing
                    Unit = 0
-                   Settings_Load()
+                   form = Start_Detailed_View()
                    Assert.Equal(picked + 1, Unit)
+                   Assert.Equal(new_limit, CSng(form.TextBox_Limit.Text))
+                   form.Hide()
+                   Limit = 0
+                   Settings_Load()
+                   Assert.Equal(new_limit, Limit)
                End Sub)
     End Sub
 End Class
