@@ -27,10 +27,17 @@ Public Class JobTests
         Return Nothing
     End Function
 
-    Private Shared Sub Read(form As Form_Main, id As Integer, Optional first As Integer = 40001, Optional n As Integer = 14)
+    ''' <summary>
+    ''' Sets the detailed view's read request through its boxes, as a user would.
+    ''' </summary>
+    Private Shared Sub Ask_For(form As Form_Main, id As Integer, Optional first As Integer = 40001, Optional n As Integer = 14)
         form.ComboBox_SlaveID_R.Text = id
         form.NumericUpDown_Register_First.Value = first
         form.NumericUpDown_Registers_N.Value = n
+    End Sub
+
+    Private Shared Sub Read(form As Form_Main, id As Integer, Optional first As Integer = 40001, Optional n As Integer = 14)
+        Ask_For(form, id, first, n)
         form.Button_Send_R.PerformClick()
         Wait_For(Function() Value(form, "CRC") <> "")
     End Sub
@@ -112,8 +119,7 @@ Public Class JobTests
     Public Sub Concise_view_reads_and_writes_a_module()
         Ui.Run(Sub()
                    Dim main As Form_Main = Main_On_Line()
-                   main.NumericUpDown_Register_First.Value = 40006
-                   main.NumericUpDown_Registers_N.Value = 5
+                   Ask_For(main, 1, 40006, 5)
                    Dim mini As Form_Mini = Concise_On_Line(main)
                    mini.ComboBox_SlaveID_RW.Text = 1
                    mini.Button_Read.PerformClick()
@@ -232,9 +238,7 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim form As Form_Main = Start_Detailed_View()
                    Assert.False(form.SerialPort_Modbus.IsOpen)
-                   form.NumericUpDown_Register_First.Value = 40001
-                   form.NumericUpDown_Registers_N.Value = 14
-                   form.ComboBox_SlaveID_R.Text = 1
+                   Ask_For(form, 1)
                    Request_R_Prepare()
                    form.TX_Data_Send()
                    Assert.Equal("COM port is closed, please select a COM port", form.ToolStripStatusLabel_Info.Text)
