@@ -382,6 +382,7 @@ Data_End:
         ' column width saver, ignore these changes.
         Status_Edit = True
         ToolStripStatusLabel_Info.Text = "Please select COM port"
+        ClosePort()
 
         SerialPort_Modbus.BaudRate = GetSetting(Application.ProductName, "Setup", "BaudRate", "9600")
         SerialPort_Modbus.DataBits = GetSetting(Application.ProductName, "Setup", "DataBits", "8")

@@ -169,15 +169,15 @@ Partial Public Class Form_Main
 
     Private Sub NumericUpDown_ReadBufferSize_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown_ReadBufferSize.ValueChanged
         If Status_Edit = False Then
-            ' The buffer size is taken from the control value and saved as entered.
-            SerialPort_Modbus.ReadBufferSize = sender.value
+            ' An open port keeps its size; the next port selection applies the saved value.
+            If Not SerialPort_Modbus.IsOpen Then SerialPort_Modbus.ReadBufferSize = sender.value
             SaveSetting(Application.ProductName, "Setup", "ReadBufferSize", sender.value)
         End If
     End Sub
 
     Private Sub NumericUpDown_WriteBufferSize_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown_WriteBufferSize.ValueChanged
         If Status_Edit = False Then
-            SerialPort_Modbus.WriteBufferSize = sender.value
+            If Not SerialPort_Modbus.IsOpen Then SerialPort_Modbus.WriteBufferSize = sender.value
             SaveSetting(Application.ProductName, "Setup", "WriteBufferSize", sender.value)
         End If
     End Sub

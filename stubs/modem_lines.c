@@ -1,8 +1,9 @@
 /* Stand-in for a serial adapter's modem lines on a pseudo-terminal. Preloaded with LD_PRELOAD:
  * where the real ioctl answers TIOCMGET, TIOCMSET, TIOCMBIS or TIOCMBIC with ENOTTY or EINVAL,
  * as a pseudo-terminal does, the call works on a word of lines kept here instead. A pseudo-terminal
- * carries bytes, not parity bits, and its tcsetattr answers EINVAL for some parity settings (Even):
- * where it does, the same settings are applied again with the parity bits cleared. */
+ * carries whole bytes, not parity bits, and its tcsetattr answers EINVAL for some parity settings
+ * (Even) and character sizes (7 or 6 bits): where it does, the same settings are applied again with
+ * the parity bits cleared and 8-bit characters. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <errno.h>
@@ -43,6 +44,7 @@ int tcsetattr(int fd, int actions, const struct termios *t)
     if (rc == 0 || errno != EINVAL)
         return rc;
     struct termios bytes = *t;
-    bytes.c_cflag &= ~(PARENB | PARODD | CMSPAR);
+    bytes.c_cflag &= ~(PARENB | PARODD | CMSPAR | CSIZE);
+    bytes.c_cflag |= CS8;
     return real_tcsetattr(fd, actions, &bytes);
 }

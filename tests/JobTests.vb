@@ -55,6 +55,7 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim form As Form_Main = Main_On_Line()
                    form.ComboBox_Parity.SelectedItem = "Even"
+                   form.ComboBox_DataBits.SelectedItem = "7"
                    Read(form, 1)
                    Assert.Equal("0A71", Value(form, "Name"))
                    Assert.Equal(CSng(Value(form, "Ka")) * 10.5 + CSng(Value(form, "Kb")), CSng(Value(form, "Value")), 3)
@@ -212,11 +213,13 @@ Public Class JobTests
     Public Sub Config_is_saved_loaded_and_reset_through_the_menu()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "a71_" & Guid.NewGuid().ToString("N") & ".cfg")
         Ui.Run(Sub()
-                   Dim form As Form_Main = Start_Detailed_View()
+                   Dim form As Form_Main = Main_On_Line()
+                   form.NumericUpDown_ReadBufferSize.UpButton()
                    form.TextBox_Limit.Text = 33
                    Answer_File(path, "Save")
                    form.ToolStripMenuItem_SaveConfig.PerformClick()
                    Assert.Contains("Limit=33", IO.File.ReadAllLines(path))
+                   Assert.Contains("ReadBufferSize=" & form.NumericUpDown_ReadBufferSize.Value, IO.File.ReadAllLines(path))
 
                    form.TextBox_Limit.Text = 44
                    Answer_File(path, "Open")
