@@ -218,8 +218,9 @@ Public Class JobTests
                    form.TextBox_Limit.Text = 33
                    Answer_File(path, "Save")
                    form.ToolStripMenuItem_SaveConfig.PerformClick()
-                   Assert.Contains("Limit=33", IO.File.ReadAllLines(path))
-                   Assert.Contains("ReadBufferSize=" & form.NumericUpDown_ReadBufferSize.Value, IO.File.ReadAllLines(path))
+                   Dim saved() As String = IO.File.ReadAllLines(path)
+                   Assert.Contains("Limit=33", saved)
+                   Assert.Contains("ReadBufferSize=" & form.NumericUpDown_ReadBufferSize.Value, saved)
 
                    form.TextBox_Limit.Text = 44
                    Answer_File(path, "Open")
