@@ -346,7 +346,8 @@ Data_End:
         On Error GoTo 10
         Dim data As String = ""
         Do
-            ' Every byte read in one pass until the buffer is empty is treated as one frame.
+            ' The bytes read until the reply their function code tells is complete and the buffer
+            ' is empty are one frame.
             RX_cnt = 0
             Do
                 RX_data(RX_cnt) = SerialPort_Modbus.ReadByte
@@ -354,13 +355,13 @@ Data_End:
                 ' Reading stops when the count reaches RX_TXData_Max, so RX_data is never written
                 ' past that index, and the frame is dropped.
                 If RX_cnt >= RX_TXData_Max Then
-                    ToolStripStatusLabel_Info.Text = "Exceeding the amount of data"
+                    Status_Text_Invoke(ToolStripStatusLabel_Info, "Exceeding the amount of data")
                     Exit Sub
                 End If
-            Loop Until SerialPort_Modbus.BytesToRead = 0
+            Loop Until SerialPort_Modbus.BytesToRead = 0 And Not Data_Received_Incomplete()
             ' True means the frame is bad, and the text left in data is shown in the status bar.
             Error_Data_Received = Correct_Data_Received(data)
-            If Error_Data_Received Then ToolStripStatusLabel_Info.Text = data
+            If Error_Data_Received Then Status_Text_Invoke(ToolStripStatusLabel_Info, data)
             Invoke(New MethodInvoker(AddressOf Display))
         Loop Until SerialPort_Modbus.BytesToRead = 0
 10:

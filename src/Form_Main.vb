@@ -60,8 +60,8 @@ Partial Public Class Form_Main
     Private Sub ComboBox_COM_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_COM.SelectedIndexChanged
         If Status_Edit = False Then                                                         ' Только за исключением редактирования интерфейса
             If ComboBox_COM.Text <> "" Then
-                ToolStripStatusLabel_RTS.BackColor = Color_Indicator_Active
-                ToolStripStatusLabel_DTR.BackColor = Color_Indicator_Active
+                ToolStripStatusLabel_RTS.BackColor = Color_Indicator_Deactive
+                ToolStripStatusLabel_DTR.BackColor = Color_Indicator_Deactive
                 If SerialPort_Modbus.IsOpen Then
                     ' RTS and DTR are dropped before the port is closed, so the device sees the
                     ' lines go inactive before the switch.

@@ -39,6 +39,7 @@ Public Class Form_Mini
         Status_Edit = True
         ToolStripStatusLabel_Info.Text = "Please select COM port"
         SerialPort_Modbus.BaudRate = GetSetting(Application.ProductName, "Setup", "BaudRate", "9600")
+        SerialPort_Modbus.ReadTimeout = GetSetting(Application.ProductName, "Setup", "ReadTimeout", "2000")
         ComboBox_Add_Values(ComboBox_Adapter, Adapter_A)
         ComboBox_Adapter.Text = GetSetting(Application.ProductName, "Setup", "Adapter", Adapter_A(0))
 
@@ -190,23 +191,23 @@ Public Class Form_Mini
     On Error GoTo Err
 Start:
         RX_cnt = 0
-        ' A frame is taken to end when the input buffer is momentarily empty. Bytes still in
-        ' transit are handled as a new frame by the restart below.
+        ' A frame ends when the reply its function code tells is complete and the input buffer is
+        ' empty; ReadByte waits up to the ReadTimeout for each byte still due.
         Do
             RX_data(RX_cnt) = SerialPort_Modbus.ReadByte
             RX_cnt = RX_cnt + 1
             ' An overlong reply is dropped whole: the handler leaves before Display runs.
             If (RX_cnt >= RX_TXData_Max) Then
-                ToolStripStatusLabel_Info.Text = "Exceeding the amount of data"
+                Status_Text_Invoke(ToolStripStatusLabel_Info, "Exceeding the amount of data")
                 Exit Sub
             End If
-        Loop While SerialPort_Modbus.BytesToRead() <> 0
+        Loop While SerialPort_Modbus.BytesToRead() <> 0 Or Data_Received_Incomplete()
         Dim RequestSend As String = ""
         Error_Data_Received = Correct_Data_Received(RequestSend)
-        ' Display is invoked whether or not the check reported an error. Only the status text
-        ' differs.
+        ' Display is invoked whether or not the check reported an error; it leaves the fields of a
+        ' bad frame as they are. Status and fields are set on the UI thread.
         If Error_Data_Received Then
-            ToolStripStatusLabel_Info.Text = RequestSend
+            Status_Text_Invoke(ToolStripStatusLabel_Info, RequestSend)
         End If
         Me.Invoke(New MethodInvoker(AddressOf Display))
         ' More bytes arrived while the frame was being shown. Restarting at Start resets RX_cnt to
@@ -238,6 +239,8 @@ Err:
             Scanning_Data = True
             Exit Sub
         End If
+        ' A frame that failed its check is neither shown nor saved.
+        If Error_Data_Received Then Exit Sub
         ' The value from byte 28 below replaces this one.
         ComboBox_Modbus.Text = RX_data(0)
         TextBox_Name.Text = HexS(RX_data(3)) + HexS(RX_data(4))
@@ -459,8 +462,8 @@ Err:
         If ComboBox_COM.Text = "" Then
             Exit Sub
         End If
-        ToolStripStatusLabel_RTS.BackColor = Color_Indicator_Active
-        ToolStripStatusLabel_DTR.BackColor = Color_Indicator_Active
+        ToolStripStatusLabel_RTS.BackColor = Color_Indicator_Deactive
+        ToolStripStatusLabel_DTR.BackColor = Color_Indicator_Deactive
 
         ' RTS and DTR are dropped before the old port closes. DoEvents and a 200 ms pause follow
         ' before the new port opens.

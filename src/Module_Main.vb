@@ -151,6 +151,20 @@ Public Module Module_Main
     End Function
 
     ''' <summary>
+    ''' True while RX_data(0) to RX_data(RX_cnt - 1) is shorter than the reply its function code
+    ''' tells: 5 bytes for an exception, 8 for a write and 5 plus the byte count for a read. The
+    ''' bytes of a reply come one at a time on the line, so an empty input buffer alone doesn't end
+    ''' it.
+    ''' </summary>
+    Public Function Data_Received_Incomplete() As Boolean
+        If RX_cnt < 3 Then Return True
+        If (RX_data(1) And &H80) <> 0 Then Return RX_cnt < 5
+        If RX_data(1) = 3 Then Return RX_cnt < 5 + RX_data(2)
+        If RX_data(1) = 16 Then Return RX_cnt < 8
+        Return False
+    End Function
+
+    ''' <summary>
     ''' Function 3: reads Registers_N registers from Register_First on Slave_ID_R.
     ''' </summary>
     Public Sub Request_R_Prepare()
@@ -231,6 +245,14 @@ Public Module Module_Main
         If form.WindowState <> FormWindowState.Normal Then Exit Sub
         Dim r As Rectangle = form.Bounds
         SaveSetting(Application.ProductName, "Position\" & form.Name, "Bounds", String.Join(",", r.X, r.Y, r.Width, r.Height))
+    End Sub
+
+    ''' <summary>
+    ''' Sets a status label's text on the thread of the strip that shows it, for the serial port's
+    ''' handlers, which run on a worker thread.
+    ''' </summary>
+    Public Sub Status_Text_Invoke(label As ToolStripStatusLabel, text As String)
+        label.Owner.Invoke(New MethodInvoker(Sub() label.Text = text))
     End Sub
 #End Region
 

@@ -3,8 +3,10 @@
 ' Each module keeps 14 holding registers, 40001 to 40014, laid out as A71 Master writes and reads
 ' them. Function 3 reads and function 16 writes any range within them; 40001 to 40005 are
 ' read-only. The Value at 40004 is worked out on each read: Ka times the module's raw reading
-' plus Kb. A frame with a bad CRC or for another slave ID gets no answer.
+' plus Kb. A frame with a bad CRC or for another slave ID gets no answer. A reply goes out a byte at
+' a time, about one character time at 9600 baud apart, as on a real line.
 Imports System.IO.Ports
+Imports System.Threading
 
 Module A71_Module
 
@@ -29,7 +31,12 @@ Module A71_Module
                     ' A silence ends the frame, as on a Modbus RTU line.
                     If frame.Count > 0 Then
                         Dim reply() As Byte = Answer(frame.ToArray())
-                        If reply IsNot Nothing Then port.Write(reply, 0, reply.Length)
+                        If reply IsNot Nothing Then
+                            For Each b As Byte In reply
+                                port.Write({b}, 0, 1)
+                                Thread.Sleep(1)
+                            Next
+                        End If
                         frame.Clear()
                     End If
                 End Try

@@ -139,6 +139,22 @@ Public Class JobTests
                    Wait_For(Function() mini.TextBox_Name.Text <> "")
                    Assert.Equal(new_limit, CSng(mini.TextBox_Limit.Text))
 
+                   ' A reply spoilt on the line is reported from the UI thread, and leaves the fields
+                   ' and the settings as they were.
+                   Dim set_on As Threading.Thread = Nothing
+                   Dim record As EventHandler = Sub() set_on = Threading.Thread.CurrentThread
+                   AddHandler mini.ToolStripStatusLabel_Info.TextChanged, record
+                   Dim spoilt(32) As Byte
+                   spoilt(0) = 1 : spoilt(1) = 3 : spoilt(2) = 28
+                   IO.File.WriteAllBytes(Environment.GetEnvironmentVariable("A71_MODULE_END"), spoilt)
+                   Wait_For(Function() mini.ToolStripStatusLabel_Info.Text = "CRC error in data received")
+                   Dim shown As Date = Now.AddMilliseconds(300)
+                   Wait_For(Function() Now > shown)
+                   RemoveHandler mini.ToolStripStatusLabel_Info.TextChanged, record
+                   Assert.Same(Threading.Thread.CurrentThread, set_on)
+                   Assert.Equal({"0A71", CStr(new_limit)}, {mini.TextBox_Name.Text, mini.TextBox_Limit.Text})
+                   Assert.Equal(new_limit, Limit)
+
                    mini.ToolStripMenuItem_View_Programmer.PerformClick()
                    Assert.True(main.Visible And Not mini.Visible)
                    main.Hide()
