@@ -89,7 +89,7 @@ Public Class Form_Mini
             SerialPort_Modbus.BreakState = True
             ' The break lasts one 11-bit character time in milliseconds plus 10 ms. At 9600 baud
             ' that is 11000 / 9600 ≈ 1.15, plus 10 ≈ 11.15, which converts to 11 ms.
-            Thread.Sleep(11000 / CDbl(SerialPort_Modbus.BaudRate) + 10)
+            Thread.Sleep(11000 / SerialPort_Modbus.BaudRate + 10)
             SerialPort_Modbus.BreakState = False
         End If
     End Sub
@@ -319,18 +319,18 @@ Err:
 
     Private Sub ComboBox_BaudRate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_BaudRate.SelectedIndexChanged
         If Status_Edit = False Then
-            SerialPort_Modbus.BaudRate = CInt(ComboBox_BaudRate.Text)
-            SaveSetting(Application.ProductName, "Setup", "BaudRate", CStr(SerialPort_Modbus.BaudRate))
+            SerialPort_Modbus.BaudRate = ComboBox_BaudRate.Text
+            SaveSetting(Application.ProductName, "Setup", "BaudRate", SerialPort_Modbus.BaudRate)
         End If
     End Sub
 
     Private Sub ComboBox_SlaveID_RW_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_SlaveID_RW.SelectedIndexChanged
         If Status_Edit = False Then
             ' The read and write slave IDs are always set together from this one box.
-            Slave_ID_R = CInt(sender.Text)
-            Slave_ID_W = CInt(sender.Text)
-            SaveSetting(Application.ProductName, "Setup", "Slave_ID_R", CStr(Slave_ID_R))
-            SaveSetting(Application.ProductName, "Setup", "Slave_ID_W", CStr(Slave_ID_W))
+            Slave_ID_R = sender.Text
+            Slave_ID_W = sender.Text
+            SaveSetting(Application.ProductName, "Setup", "Slave_ID_R", Slave_ID_R)
+            SaveSetting(Application.ProductName, "Setup", "Slave_ID_W", Slave_ID_W)
         End If
     End Sub
 
@@ -343,12 +343,12 @@ Err:
         ' is saved.
         If Status_Edit = False Then
             If IsNumeric(sender.text) Then
-                Dim temp_text As Single = sender.text
+                Dim d As Single = sender.text
                 ' Zero is refused even inside the range. Non-numeric or out-of-range text stays in
                 ' the box but is not stored.
-                If temp_text >= Ka_Min And temp_text <= Ka_Max AndAlso temp_text <> 0 Then
-                    Ka = temp_text
-                    SaveSetting(Application.ProductName, "Setup", "Ka", CStr(Ka))
+                If d >= Ka_Min And d <= Ka_Max AndAlso d <> 0 Then
+                    Ka = d
+                    SaveSetting(Application.ProductName, "Setup", "Ka", Ka)
                 End If
             End If
         End If
@@ -357,10 +357,10 @@ Err:
     Private Sub TextBox_Sensor_Kb_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Sensor_Kb.TextChanged
         If Status_Edit = False Then
             If IsNumeric(sender.text) Then
-                Dim temp_text As Single = sender.text
-                If temp_text >= Kb_Min And temp_text <= Kb_Max Then
-                    Kb = temp_text
-                    SaveSetting(Application.ProductName, "Setup", "Kb", CStr(Kb))
+                Dim d As Single = sender.text
+                If d >= Kb_Min And d <= Kb_Max Then
+                    Kb = d
+                    SaveSetting(Application.ProductName, "Setup", "Kb", Kb)
                 End If
             End If
         End If
@@ -369,10 +369,10 @@ Err:
     Private Sub TextBox_Limit_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Limit.TextChanged
         If Status_Edit = False Then
             If IsNumeric(sender.text) Then
-                Dim temp_text As Single = sender.text
-                If temp_text >= Limit_Min And temp_text <= Limit_Max Then
-                    Limit = temp_text
-                    SaveSetting(Application.ProductName, "Setup", "Limit", CStr(Limit))
+                Dim d As Single = sender.text
+                If d >= Limit_Min And d <= Limit_Max Then
+                    Limit = d
+                    SaveSetting(Application.ProductName, "Setup", "Limit", Limit)
                 End If
             End If
         End If
@@ -381,76 +381,76 @@ Err:
     Private Sub ComboBox_Unit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Unit.SelectedIndexChanged
         If Status_Edit = False Then
             Unit = ComboBox_Unit.SelectedIndex + 1
-            SaveSetting(Application.ProductName, "Setup", "Unit_W", CStr(Unit))
+            SaveSetting(Application.ProductName, "Setup", "Unit_W", Unit)
         End If
     End Sub
     Private Sub ComboBox_Analisis_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Analisis.SelectedIndexChanged
         If Status_Edit = False Then
             Analisis = ComboBox_Analisis.SelectedIndex + 1
-            SaveSetting(Application.ProductName, "Setup", "Analisis", CStr(Analisis))
+            SaveSetting(Application.ProductName, "Setup", "Analisis", Analisis)
         End If
     End Sub
 
     Private Sub ComboBox_BaudRate_W_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_BaudRate_W.SelectedIndexChanged
         If Status_Edit = False Then
             BaudRate_W = ComboBox_BaudRate_W.SelectedIndex + 1
-            SaveSetting(Application.ProductName, "Setup", "BaudRate_W", CStr(BaudRate_W))
+            SaveSetting(Application.ProductName, "Setup", "BaudRate_W", BaudRate_W)
         End If
     End Sub
 
     Private Sub ComboBox_Modbus_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Modbus.SelectedIndexChanged
         If Status_Edit = False Then
             Modbus = ComboBox_Modbus.SelectedIndex + 1
-            SaveSetting(Application.ProductName, "Setup", "Modbus", CStr(Modbus))
+            SaveSetting(Application.ProductName, "Setup", "Modbus", Modbus)
         End If
     End Sub
 
     Private Sub CheckBox_View_WorkDot_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_View_WorkDot.CheckedChanged
         If Status_Edit = False Then
             View_WorkDot = CheckBox_View_WorkDot.Checked
-            SaveSetting(Application.ProductName, "Setup", "View_WorkDot", CStr(View_WorkDot))
+            SaveSetting(Application.ProductName, "Setup", "View_WorkDot", View_WorkDot)
         End If
     End Sub
 
     Private Sub CheckBox_View_Unit_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_View_Unit.CheckedChanged
         If Status_Edit = False Then
             View_Unit = CheckBox_View_Unit.Checked
-            SaveSetting(Application.ProductName, "Setup", "View_Unit", CStr(View_Unit))
+            SaveSetting(Application.ProductName, "Setup", "View_Unit", View_Unit)
         End If
     End Sub
 
     Private Sub CheckBox_View_Level_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_View_Level.CheckedChanged
         If Status_Edit = False Then
             View_Level = CheckBox_View_Level.Checked
-            SaveSetting(Application.ProductName, "Setup", "View_Level", CStr(View_Level))
+            SaveSetting(Application.ProductName, "Setup", "View_Level", View_Level)
         End If
     End Sub
 
     Private Sub CheckBox_View_Limit_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_View_Limit.CheckedChanged
         If Status_Edit = False Then
             View_Limit = CheckBox_View_Limit.Checked
-            SaveSetting(Application.ProductName, "Setup", "View_Limit", CStr(View_Limit))
+            SaveSetting(Application.ProductName, "Setup", "View_Limit", View_Limit)
         End If
     End Sub
 
     Private Sub CheckBox_View_Status_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_View_Status.CheckedChanged
         If Status_Edit = False Then
             View_Status = CheckBox_View_Status.Checked
-            SaveSetting(Application.ProductName, "Setup", "View_Status", CStr(View_Status))
+            SaveSetting(Application.ProductName, "Setup", "View_Status", View_Status)
         End If
     End Sub
 
     Private Sub CheckBox_Relay_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Relay.CheckedChanged
         If Status_Edit = False Then
             Relay = CheckBox_Relay.Checked
-            SaveSetting(Application.ProductName, "Setup", "Relay", CStr(Relay))
+            SaveSetting(Application.ProductName, "Setup", "Relay", Relay)
         End If
     End Sub
 
     Private Sub CheckBox_Buzzer_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Buzzer.CheckedChanged
         If Status_Edit = False Then
             Buzzer = CheckBox_Buzzer.Checked
-            SaveSetting(Application.ProductName, "Setup", "Buzzer", CStr(Buzzer))
+            SaveSetting(Application.ProductName, "Setup", "Buzzer", Buzzer)
         End If
     End Sub
 
@@ -475,7 +475,7 @@ Err:
             Thread.Sleep(200)
         End If
         SerialPort_Modbus.PortName = ComboBox_COM.Text
-        SerialPort_Modbus.BaudRate = CInt(ComboBox_BaudRate.Text)
+        SerialPort_Modbus.BaudRate = ComboBox_BaudRate.Text
         Try
             ' A failed open only reports the message. The steps below then see IsOpen as False and
             ' leave the buttons as they were.
