@@ -20,7 +20,7 @@ Partial Public Class Form_Main
         Dim i As Integer
         Dim i_first As Integer
         Dim i_value As Integer
-        Dim RX_cnt As Integer
+        Dim Data_Left As Integer
         Dim Register_counter As Integer
 
         i = 0
@@ -38,11 +38,11 @@ Partial Public Class Form_Main
         i += 1
         Register_counter += 1
 
-        ' RX_cnt counts down the data bytes still to show, and a block is left through Data_End
+        ' Data_Left counts down the data bytes still to show, and a block is left through Data_End
         ' once it reaches zero.
-        RX_cnt = RX_data(i)
-        DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_cnt)
-        DataGridView_Read.Rows(Register_counter).Cells("Values").Value = RX_cnt
+        Data_Left = RX_data(i)
+        DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(Data_Left)
+        DataGridView_Read.Rows(Register_counter).Cells("Values").Value = Data_Left
         i += 1
         Register_counter += 1
 
@@ -54,8 +54,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40002 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -65,8 +65,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40003 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -75,13 +75,13 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40004 Then
             ' A float spans two registers. When fewer than four data bytes remain, only the two
             ' present are shown, with "Error" as the value.
-            If RX_cnt >= 4 Then
+            If Data_Left >= 4 Then
                 DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1)) & " " & HexS(RX_data(i + 2)) & " " & HexS(RX_data(i + 3))
                 ' BitConverter uses the machine byte order, so RX_data(i) to RX_data(i + 3) are
                 ' read in the order they arrived, with no swap.
@@ -96,8 +96,8 @@ Partial Public Class Form_Main
             ' Moving by two keeps i_first on the next field's address. The odd addresses 40005,
             ' 40007, 40009 and 40011 are therefore reached only when a read starts there.
             i_first += 2
-            RX_cnt -= 4
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 4
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         ' This is the second half of the float at 40004, so it can't be decoded alone and is
         ' marked "Error".
@@ -108,11 +108,11 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40006 Then
-            If RX_cnt >= 4 Then
+            If Data_Left >= 4 Then
                 DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1)) & " " & HexS(RX_data(i + 2)) & " " & HexS(RX_data(i + 3))
                 DataGridView_Read.Rows(Register_counter).Cells("Values").Value = BitConverter.ToSingle(RX_data, i)
             Else
@@ -123,8 +123,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 2
-            RX_cnt -= 4
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 4
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40007 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -133,11 +133,11 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40008 Then
-            If RX_cnt >= 4 Then
+            If Data_Left >= 4 Then
                 DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1)) & " " & HexS(RX_data(i + 2)) & " " & HexS(RX_data(i + 3))
                 DataGridView_Read.Rows(Register_counter).Cells("Values").Value = BitConverter.ToSingle(RX_data, i)
             Else
@@ -148,8 +148,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 2
-            RX_cnt -= 4
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 4
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40009 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -158,11 +158,11 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40010 Then
-            If RX_cnt >= 4 Then
+            If Data_Left >= 4 Then
                 DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1)) & " " & HexS(RX_data(i + 2)) & " " & HexS(RX_data(i + 3))
                 DataGridView_Read.Rows(Register_counter).Cells("Values").Value = BitConverter.ToSingle(RX_data, i)
             Else
@@ -173,8 +173,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 2
-            RX_cnt -= 4
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 4
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40011 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -183,8 +183,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40012 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -211,8 +211,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40013 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -238,8 +238,8 @@ Partial Public Class Form_Main
             Register_counter += 1
 
             i_first += 1
-            RX_cnt -= 2
-            If RX_cnt <= 0 Then GoTo Data_End
+            Data_Left -= 2
+            If Data_Left <= 0 Then GoTo Data_End
         End If
         If i_first = 40014 Then
             DataGridView_Read.Rows(Register_counter).Cells("Bytes").Value = HexS(RX_data(i)) & " " & HexS(RX_data(i + 1))
@@ -302,7 +302,7 @@ Partial Public Class Form_Main
 
             i_first += 1
             ' This is the last field, so control falls through to Data_End with no jump.
-            RX_cnt -= 2
+            Data_Left -= 2
         End If
 ' The two bytes after the data are shown together as one hex pair. These are the checksum bytes.
 Data_End:
@@ -344,7 +344,7 @@ Data_End:
     ''' </summary>
     Private Sub SerialPort_Modbus_DataReceived(sender As Object, e As SerialDataReceivedEventArgs) Handles SerialPort_Modbus.DataReceived
         On Error GoTo 10
-        Dim data As String = ""
+        Dim message As String = ""
         Do
             ' The bytes read until the reply their function code tells is complete and the buffer
             ' is empty are one frame.
@@ -359,9 +359,9 @@ Data_End:
                     Exit Sub
                 End If
             Loop Until SerialPort_Modbus.BytesToRead = 0 And Not Data_Received_Incomplete()
-            ' True means the frame is bad, and the text left in data is shown in the status bar.
-            Error_Data_Received = Correct_Data_Received(data)
-            If Error_Data_Received Then Status_Text_Invoke(ToolStripStatusLabel_Info, data)
+            ' True means the frame is bad, and the text left in message is shown in the status bar.
+            Error_Data_Received = Correct_Data_Received(message)
+            If Error_Data_Received Then Status_Text_Invoke(ToolStripStatusLabel_Info, message)
             Invoke(New MethodInvoker(AddressOf Display))
         Loop Until SerialPort_Modbus.BytesToRead = 0
 10:

@@ -5,7 +5,7 @@ Imports System.Media
 Partial Public Class Form_Main
     Inherits System.Windows.Forms.Form
 
-#Region "Ports clicks"
+#Region "Text boxes"
     Private Sub TextBox_Sensor_Ka_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Sensor_Ka.TextChanged
         ' While Status_Edit is True, text set by code is neither checked nor saved.
         If Not Status_Edit Then
@@ -252,10 +252,10 @@ Partial Public Class Form_Main
         DataGridView_Read.Rows.Clear()
         Dim reg As Integer = Register_First
         Dim cnt As Integer = Registers_N
-        Dim save1 As Boolean = False
-        Dim save2 As Boolean = False
-        Dim save3 As Boolean = False
-        Dim save4 As Boolean = False
+        Dim Row_40004 As Boolean = False
+        Dim Row_40006 As Boolean = False
+        Dim Row_40008 As Boolean = False
+        Dim Row_40010 As Boolean = False
 
         'cycle print (ID, F, -|L)
         DataGridView_Read.Rows.Add()
@@ -301,10 +301,10 @@ Partial Public Class Form_Main
         End If
 
         If reg = 40004 Then
-            ' save1 to save4 mark that the first half of a pair got a row in this call. The second
-            ' half then renames row i - 1 instead of adding a row. A range that starts on the
+            ' Row_40004 to Row_40010 mark that the first half of a pair got a row in this call. The
+            ' second half then renames row i - 1 instead of adding a row. A range that starts on the
             ' second half gives that register its own "-" row.
-            save1 = True
+            Row_40004 = True
             DataGridView_Read.Rows.Add()
             DataGridView_Read.Rows(i).Cells("Registers").Value = "40004"
             DataGridView_Read.Rows(i).Cells("Names").Value = "-"
@@ -314,7 +314,7 @@ Partial Public Class Form_Main
             If cnt <= 0 Then GoTo Exit_For
         End If
         If reg = 40005 Then
-            If save1 Then
+            If Row_40004 Then
                 DataGridView_Read.Rows(i - 1).Cells("Registers").Value = "40004, 40005"
                 DataGridView_Read.Rows(i - 1).Cells("Names").Value = "Value"
             Else
@@ -330,7 +330,7 @@ Partial Public Class Form_Main
         End If
 
         If reg = 40006 Then
-            save2 = True
+            Row_40006 = True
             DataGridView_Read.Rows.Add()
             DataGridView_Read.Rows(i).Cells("Registers").Value = "40006"
             DataGridView_Read.Rows(i).Cells("Names").Value = "-"
@@ -340,7 +340,7 @@ Partial Public Class Form_Main
             If cnt <= 0 Then GoTo Exit_For
         End If
         If reg = 40007 Then
-            If save2 Then
+            If Row_40006 Then
                 DataGridView_Read.Rows(i - 1).Cells("Registers").Value = "40006, 40007"
                 DataGridView_Read.Rows(i - 1).Cells("Names").Value = "Ka"
             Else
@@ -355,7 +355,7 @@ Partial Public Class Form_Main
         End If
 
         If reg = 40008 Then
-            save3 = True
+            Row_40008 = True
             DataGridView_Read.Rows.Add()
             DataGridView_Read.Rows(i).Cells("Registers").Value = "40008"
             DataGridView_Read.Rows(i).Cells("Names").Value = "-"
@@ -365,7 +365,7 @@ Partial Public Class Form_Main
             If cnt <= 0 Then GoTo Exit_For
         End If
         If reg = 40009 Then
-            If save3 Then
+            If Row_40008 Then
                 DataGridView_Read.Rows(i - 1).Cells("Registers").Value = "40008, 40009"
                 DataGridView_Read.Rows(i - 1).Cells("Names").Value = "Kb"
             Else
@@ -380,7 +380,7 @@ Partial Public Class Form_Main
         End If
 
         If reg = 40010 Then
-            save4 = True
+            Row_40010 = True
             DataGridView_Read.Rows.Add()
             DataGridView_Read.Rows(i).Cells("Registers").Value = "40010"
             DataGridView_Read.Rows(i).Cells("Names").Value = "-"
@@ -390,7 +390,7 @@ Partial Public Class Form_Main
             If cnt <= 0 Then GoTo Exit_For
         End If
         If reg = 40011 Then
-            If save4 Then
+            If Row_40010 Then
                 DataGridView_Read.Rows(i - 1).Cells("Registers").Value = "40010, 40011"
                 DataGridView_Read.Rows(i - 1).Cells("Names").Value = "Limit"
             Else

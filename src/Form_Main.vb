@@ -25,18 +25,18 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub Form_Main_Closed(sender As Object, e As EventArgs) Handles Me.Closed
-        Dim Mem As String
+        Dim Remark_Text As String
         ' One entry per current grid row; with no rows nothing is saved, and entries for rows
         ' beyond the current count keep their earlier values.
         For row As Integer = 0 To DataGridView_Read.RowCount - 1
             ' Looks up the column by its name "Remark", so renaming that column breaks this
             ' lookup.
-            Mem = DataGridView_Read.Rows(row).Cells("Remark").Value
+            Remark_Text = DataGridView_Read.Rows(row).Cells("Remark").Value
             ' An empty cell yields Nothing, which is stored as an empty string so an earlier
             ' remark is overwritten.
-            If IsNothing(Mem) Then Mem = ""
+            If IsNothing(Remark_Text) Then Remark_Text = ""
             ' Keys are built from the one-based row number through Double_Char.
-            SaveSetting(Application.ProductName, "Setup\Tables\Read", Double_Char(row + 1) + "_Remark", Mem)
+            SaveSetting(Application.ProductName, "Setup\Tables\Read", Double_Char(row + 1) + "_Remark", Remark_Text)
         Next
         ClosePort()
         Form_Position_And_Size_Save(Me)

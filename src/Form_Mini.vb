@@ -202,12 +202,12 @@ Start:
                 Exit Sub
             End If
         Loop While SerialPort_Modbus.BytesToRead() <> 0 Or Data_Received_Incomplete()
-        Dim RequestSend As String = ""
-        Error_Data_Received = Correct_Data_Received(RequestSend)
+        Dim message As String = ""
+        Error_Data_Received = Correct_Data_Received(message)
         ' Display is invoked whether or not the check reported an error; it leaves the fields of a
         ' bad frame as they are. Status and fields are set on the UI thread.
         If Error_Data_Received Then
-            Status_Text_Invoke(ToolStripStatusLabel_Info, RequestSend)
+            Status_Text_Invoke(ToolStripStatusLabel_Info, message)
         End If
         Me.Invoke(New MethodInvoker(AddressOf Display))
         ' More bytes arrived while the frame was being shown. Restarting at Start resets RX_cnt to

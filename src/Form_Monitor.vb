@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.Threading
 Public Class Form_Monitor
 
-#Region "New Settings"
+#Region "State"
     ''' <summary>
     ''' Stays False while Form_Load applies the stored widths, so those assignments are not saved
     ''' again.
@@ -14,15 +14,15 @@ Public Class Form_Monitor
 #End Region
 
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim myVal As Integer
+        Dim Row_Count As Integer
         Dim my_setting As String
         DataGridView_A71.Rows.Clear()
         my_setting = GetSetting(Application.ProductName, "Setup\Tables\Monitor", "Count", "0")
         ' Implicit conversion throws if the stored Count is not numeric.
-        myVal = my_setting
-        If myVal > 0 Then
-            DataGridView_A71.RowCount = myVal
-            For q = 0 To myVal - 1
+        Row_Count = my_setting
+        If Row_Count > 0 Then
+            DataGridView_A71.RowCount = Row_Count
+            For q = 0 To Row_Count - 1
                 ' Keys are numbered from 1 and must match the names written in Form_Closed.
                 DataGridView_A71.Rows(q).Cells("Slave_ID").Value = GetSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Slave_ID", "")
                 DataGridView_A71.Rows(q).Cells("Remarks").Value = GetSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Remark", "")
@@ -47,15 +47,15 @@ Public Class Form_Monitor
     End Sub
 
     Private Sub Form_Closed(sender As Object, e As EventArgs) Handles Me.Closed
-        Dim myVal As String
+        Dim Cell_Value As String
         SaveSetting(Application.ProductName, "Setup\Tables\Monitor", "Count", DataGridView_A71.RowCount)
         For q = 0 To DataGridView_A71.RowCount - 1
-            myVal = DataGridView_A71.Rows(q).Cells("Slave_ID").Value
-            If IsNothing(myVal) Then myVal = ""
-            SaveSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Slave_ID", myVal)
-            myVal = DataGridView_A71.Rows(q).Cells("Remarks").Value
-            If IsNothing(myVal) Then myVal = ""
-            SaveSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Remark", myVal)
+            Cell_Value = DataGridView_A71.Rows(q).Cells("Slave_ID").Value
+            If IsNothing(Cell_Value) Then Cell_Value = ""
+            SaveSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Slave_ID", Cell_Value)
+            Cell_Value = DataGridView_A71.Rows(q).Cells("Remarks").Value
+            If IsNothing(Cell_Value) Then Cell_Value = ""
+            SaveSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Remark", Cell_Value)
         Next
         Form_Position_And_Size_Save(Me)
     End Sub
@@ -79,7 +79,7 @@ Public Class Form_Monitor
     End Sub
 
     Private Sub Timer_Scan_Tick(sender As Object, e As EventArgs) Handles Timer_Scan.Tick
-        Dim my_Temp_String As String
+        Dim Slave_ID_Text As String
         If DataGridView_A71.RowCount <> 0 Then
             ' A send that found the port closed has cleared Scanning_Run; the monitor then stops.
             ' While it runs, the poll goes on from the row it has reached.
@@ -105,9 +105,9 @@ Public Class Form_Monitor
                 DataGridView_A71.Rows(Row_Scan).Cells("Values").Value = "?"
                 DataGridView_A71.Rows(Row_Scan).Selected = True
                 DataGridView_A71.Refresh()
-                my_Temp_String = DataGridView_A71.Rows(Row_Scan).Cells("Slave_ID").Value
-                If IsNumeric(my_Temp_String) Then
-                    Slave_ID_Scan = my_Temp_String
+                Slave_ID_Text = DataGridView_A71.Rows(Row_Scan).Cells("Slave_ID").Value
+                If IsNumeric(Slave_ID_Text) Then
+                    Slave_ID_Scan = Slave_ID_Text
                     ' An ID outside Modbus_Min..Modbus_Max sends nothing and leaves Scanning_Send
                     ' set, so the next tick moves to the next row.
                     If Slave_ID_Scan >= Modbus_Min And Slave_ID_Scan <= Modbus_Max Then
