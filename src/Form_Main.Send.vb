@@ -145,16 +145,12 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub ToolStripMenuItem_LoadConfig_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_LoadConfig.Click
-        Dim ret As Boolean
-        ret = Menu_File_LoadConfig()
         ' Config runs only when the load returns True; otherwise the form stays as it is.
-        If ret Then Config()
+        If Menu_File_LoadConfig() Then Config()
     End Sub
 
     Private Sub ToolStripMenuItem_Reset_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_Reset.Click
-        Dim ret As Boolean
-        ret = Menu_File_Reset()
-        If ret Then Config()
+        If Menu_File_Reset() Then Config()
     End Sub
 
     Private Sub ToolStripMenuItem_Exit_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_Exit.Click

@@ -17,9 +17,8 @@ Public Class Form_Monitor
         Dim Row_Count As Integer
         Dim my_setting As String
         DataGridView_A71.Rows.Clear()
-        my_setting = GetSetting(Application.ProductName, "Setup\Tables\Monitor", "Count", "0")
         ' Implicit conversion throws if the stored Count is not numeric.
-        Row_Count = my_setting
+        Row_Count = GetSetting(Application.ProductName, "Setup\Tables\Monitor", "Count", "0")
         If Row_Count > 0 Then
             DataGridView_A71.RowCount = Row_Count
             For q = 0 To Row_Count - 1
@@ -28,7 +27,7 @@ Public Class Form_Monitor
                 DataGridView_A71.Rows(q).Cells("Remarks").Value = GetSetting(Application.ProductName, "Setup\Tables\Monitor", Double_Char(q + 1) & "_Remark", "")
             Next
         End If
-        For i As Integer = 0 To DataGridView_A71.ColumnCount - 1 Step +1
+        For i As Integer = 0 To DataGridView_A71.ColumnCount - 1
             my_setting = GetSetting(Application.ProductName, "Setup\Tables\Monitor", "Column_Width_" & DataGridView_A71.Columns(i).Name, "")
             If my_setting <> "" Then
                 DataGridView_A71.Columns(i).Width = my_setting
@@ -88,7 +87,7 @@ Public Class Form_Monitor
             ' Interval 100 and ReadTimeout 1000, that is 10 ticks.
             TimeOut_Wait += Timer_Scan.Interval
             If TimeOut_Wait >= Form_Main.SerialPort_Modbus.ReadTimeout Then
-                For q As Integer = 0 To DataGridView_A71.RowCount - 1 Step +1
+                For q As Integer = 0 To DataGridView_A71.RowCount - 1
                     If IsNumeric(DataGridView_A71.Rows(q).Cells("Slave_ID").Value) Then
                         ' Every row with the last polled ID is marked, so duplicate IDs all show
                         ' the time out.
@@ -151,7 +150,7 @@ Public Class Form_Monitor
                 ' BitConverter reads bytes 3 to 6 as a Single in machine byte order, with no
                 ' reordering.
                 If RX_data(1) = 3 And RX_data(2) = 4 Then
-                    For q = 0 To DataGridView_A71.RowCount - 1 Step +1
+                    For q = 0 To DataGridView_A71.RowCount - 1
                         If IsNumeric(DataGridView_A71.Rows(q).Cells("Slave_ID").Value) Then
                             If DataGridView_A71.Rows(q).Cells("Slave_ID").Value = RX_data(0) Then
                                 DataGridView_A71.Rows(q).Cells("Values").Value = BitConverter.ToSingle(RX_data, 3)
